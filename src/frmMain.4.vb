@@ -251,7 +251,7 @@ Partial Public Class frmMain
         TreeViewProject.Nodes.Clear()
         TreeViewProject.Sorted = True
         ListViewInvalidFolderNames.Items.Clear()
-        RootNode = TreeViewProject.Nodes.Add(StripSlash(ProjectPath).ToLower)
+        RootNode = TreeViewProject.Nodes.Add(StripSlash(ProjectPath))
         Dim odirinfo As DirectoryInfo = New DirectoryInfo(ProjectPath)
         ' This assignment resets TotalProjectFiles to the root folder's own files. RecurseFolders
         ' then adds every subfolder's files to it.
@@ -278,10 +278,10 @@ Partial Public Class frmMain
         ' descendants, which becomes the node's Tag and return value.
         TotalProjectFiles = TotalProjectFiles + Folder.GetFiles.Length
         subherefiles = subherefiles + Folder.GetFiles.Length
-        xNode = xNode.Nodes.Add(Folder.Name.ToLower)
+        xNode = xNode.Nodes.Add(Folder.Name)
         ' Mid is 1-based, so the key starts at character ProjectPath.Length of the lower-case full
         ' path. For example, with ProjectPath "C:\Proj\" (8 characters) and a root node text of
-        ' "c:\proj", the folder "docs" gives the key "\docs".
+        ' "C:\Proj", the folder "Docs" gives the key "\docs".
         fname = Mid(xNode.FullPath.ToLower, ProjectPath.Length)
         ' Paths are lower-cased, so folders differing only in case share one key and are recorded
         ' once.

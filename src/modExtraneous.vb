@@ -60,8 +60,9 @@ Module modExtraneous
     ''param = full folder description
     Private Function isExtraneous(ByVal FullPath As String) As Boolean
         ' The project path is made relative with "" but template nodes with "root", so both forms
-        ' must come out equal for a match.
-        Dim xFolder As String = MakeRelative(FullPath, "")
+        ' must come out equal for a match. Nodes keep the folders' case, so that they can be read
+        ' on a file system that tells case apart; the template is lower case.
+        Dim xFolder As String = MakeRelative(FullPath, "").ToLower
         Dim tn As TreeNode
         For Each tn In fmain.TreeViewFolderTemplate.Nodes(0).Nodes
             ' Exit Function returns False here, so a stop never flags a folder as extraneous.
@@ -107,7 +108,7 @@ Module modExtraneous
     Private Function RecurseControl(ByVal tNode As TreeNode, ByVal FullPath As String) As Boolean
         ' Returns False as soon as any node below tNode matches. A stop also returns False, which
         ' callers read as a match.
-        Dim xFolder As String = MakeRelative(FullPath, "")
+        Dim xFolder As String = MakeRelative(FullPath, "").ToLower
         Dim tn As TreeNode
         If StopProcessing Then Exit Function
         For Each tn In tNode.Nodes

@@ -141,6 +141,40 @@ Module modMain
         Comments = 5
     End Enum
 
+    'report tree node keys; the value indexes Titles
+    Friend Enum TK As Integer
+        Missing_Folders = 0
+        Non_Standard_Folder_Names = 1
+        Invalid_Folder_Names = 2
+        Directory_Structure = 3
+        Required_ED_Files = 4
+        SheetNDX_Files = 5
+        Invalid_File_Names = 6
+        Duplicate_File_Names = 7
+        Duplicate_File_Data = 8
+        Miscellaneous = 9
+        Project_Files = 10
+        Non_Standard_File_Names = 11
+        Quality_Control_Reports = 12
+        Critical_Files = 13
+        Design_Attributes = 14
+        Drawing_Files = 15
+        Manifest_Files = 17
+        Signature_Files = 18
+        Disk_Files = 19
+        Index_Files = 20
+        Not_Signed_Sealed_Files = 21
+        Pedds_Files = 22
+        File_Search = 23
+        Reports = 24
+    End Enum
+    'report tree node texts, as the designer names the same nodes; 16 has no node
+    Friend Titles() As String = {"Missing Folders", "Non-Standard Folder Names", "Invalid Folder Names", "Directory Structure", _
+        "Required Files", "SheetNDX Files", "Invalid File Names", "Duplicate File Names", "Duplicate File Data", "Miscellaneous Files", _
+        "Project Files", "Non-Standard File Names", "Quality Control Reports", "Critical Files", "Design Attributes", "Drawing Files", _
+        Nothing, "Manifest Files", "Signature Files", "Disk Files", "Index Files", "Not Signed or Sealed Files", "Pedds Files", _
+        "File Search", "Reports"}
+
 #Region "Global variables Init"
     ''end init of global variables
     '''global command line arguments

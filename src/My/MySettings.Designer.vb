@@ -117,5 +117,26 @@ Namespace My
                 Me("ENABLE_CLASSIC_ELECTRONIC_DELIVERY") = value
             End Set
         End Property
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("filechecker-feedback@localhost")>  _
+        Public ReadOnly Property FEEDBACK_ADDRESS() As String
+            Get
+                Return CType(Me("FEEDBACK_ADDRESS"),String)
+            End Get
+        End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.FileCheckerMELROZO.My.MySettings
+            Get
+                Return Global.FileCheckerMELROZO.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

@@ -1,0 +1,64 @@
+Imports QCStandards
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the main form as the program does, on project folders that a test writes.
+''' </summary>
+Module TestSupport
+
+    Function RepoFolder() As String
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until Directory.Exists(Path.Combine(d.FullName, "stubs", "site"))
+            d = d.Parent
+        Loop
+        Return d.FullName
+    End Function
+
+    ''' <summary>
+    ''' A fresh main form, shown so that its Load runs MainStartup with the site stand-in. The
+    ''' lists that MainStartup appends to are emptied first, as in a new process.
+    ''' </summary>
+    Function NewMainForm(Optional ByVal WithSite As Boolean = True) As frmMain
+        Environment.SetEnvironmentVariable(FileCheckerMELROZO.My.MySettings.Default.PELTELIN_SERVER, If(WithSite, Path.Combine(RepoFolder, "stubs", "site"), Nothing))
+        FileCheckerMELROZO.My.MySettings.Default.OPEN_CURRENT_PROJECT = False
+        FileCheckerMELROZO.My.MySettings.Default.ENABLE_CLASSIC_ELECTRONIC_DELIVERY = False
+        alStandardFolders.Clear()
+        slCAiCEFileTypes.Clear()
+        StopProcessing = False
+        DigitalDelivery = True
+        Dim f As New frmMain
+        f.Show()
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' A new project folder holding the given files (relative path with "/", text) and folders
+    ''' (a path ending in "/").
+    ''' </summary>
+    Function MakeProject(ParamArray Entries() As String) As String
+        Dim root As String = Path.Combine(Path.GetTempPath, "fc-" & Guid.NewGuid.ToString("N").Substring(0, 8), "Proj")
+        Directory.CreateDirectory(root)
+        For n As Integer = 0 To Entries.Length - 1 Step 2
+            Dim p As String = Path.Combine(root, Entries(n))
+            If Entries(n).EndsWith("/") Then
+                Directory.CreateDirectory(p)
+            Else
+                Directory.CreateDirectory(Path.GetDirectoryName(p))
+                File.WriteAllText(p, Entries(n + 1))
+            End If
+        Next
+        Return root
+    End Function
+
+    ''opens the folder through the recent-project item of the File menu
+    Sub OpenThroughMenu(ByVal f As frmMain, ByVal Folder As String)
+        f.MenuItemFile1.Text = Folder
+        f.MenuItemFile1.PerformClick()
+    End Sub
+
+    Function Texts(ByVal lv As ListView, Optional ByVal Column As Integer = 0) As String()
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Column).Text).ToArray
+    End Function
+
+End Module
