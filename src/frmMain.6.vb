@@ -568,6 +568,13 @@ Partial Public Class frmMain
         MsgBox("Comments not implemented for this listview")
     End Sub
 
+    ''' <summary>
+    ''' Comments can be opened or saved only while a project is open.
+    ''' </summary>
+    Private Sub MenuItem1_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Popup
+        MenuItemComments.Enabled = TreeViewProject.Nodes.Count > 0
+    End Sub
+
     Private Sub MenuItemOpenTest()
         MenuItemOpen_Click(New Object, New EventArgs)
     End Sub

@@ -1,4 +1,5 @@
 Imports QCStandards
+Imports System.Collections.Generic
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -57,8 +58,41 @@ Module TestSupport
         f.MenuItemFile1.PerformClick()
     End Sub
 
+    ''raises a menu's Popup as opening it does
+    Sub Popup(ByVal m As MenuItem)
+        GetType(MenuItem).GetMethod("OnPopup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, {EventArgs.Empty})
+    End Sub
+
     Function Texts(ByVal lv As ListView, Optional ByVal Column As Integer = 0) As String()
         Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Column).Text).ToArray
     End Function
 
 End Module
+
+''' <summary>
+''' Answers each message box that the code shows while it is in use, and keeps their texts.
+''' </summary>
+Class MessageBoxAnswerer
+    Implements IDisposable
+    Private WithEvents Tick As New Timer With {.Interval = 50}
+    Private ReadOnly Answer As DialogResult
+    Public ReadOnly Shown As New List(Of String)
+
+    Sub New(ByVal Answer As DialogResult)
+        Me.Answer = Answer
+        Tick.Start()
+    End Sub
+
+    Private Sub Tick_Tick(sender As Object, e As EventArgs) Handles Tick.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If f.GetType.Name = "MessageBoxForm" Then
+                Shown.Add(String.Join(" ", f.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) fi.GetValue(f))))
+                f.DialogResult = Answer
+            End If
+        Next
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        Tick.Stop()
+    End Sub
+End Class
