@@ -12,8 +12,78 @@ Module modProjectFiles
         Next
     End Sub
 
+    ''' <summary>
+    ''' Fills the Project tab's lists from slAllProjectFiles: names, duplicate names, duplicate
+    ''' data and CAiCE types; in a classic delivery also the required files and Sheetndx##.htm.
+    ''' Each "All" list holds every file, green when it passes; its twin holds the others.
+    ''' </summary>
     Friend Function LoadProjectFiles() As Boolean
-        Throw New NotImplementedException
+        Dim lists() As ListView = {fmain.ListViewProjectFiles, fmain.ListViewProjectFilesAll, fmain.ListViewDuplicateFileNames, _
+            fmain.ListViewDuplicateFileNamesAll, fmain.ListViewDuplicateFileData, fmain.ListViewDuplicateFileDataAll, _
+            fmain.ListViewMiscellaneous, fmain.ListViewRequiredEDFiles, fmain.ListViewSheetNDX, fmain.ListViewSheetNDXAll}
+        For Each lv As ListView In lists
+            lv.Items.Clear()
+        Next
+        Try
+            Dim names As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
+            Dim shas As New Dictionary(Of String, Integer)
+            Dim sha As New Dictionary(Of String, String)
+            fmain.ProgressBar1.Maximum = slAllProjectFiles.Count
+            fmain.ProgressBar1.Value = 0
+            fmain.ProgressBar1.Visible = True
+            For Each fi As IO.FileInfo In slAllProjectFiles.Values
+                fmain.ProgressBar1.Value += 1
+                Application.DoEvents()
+                sha(fi.FullName) = GetSHA(fi)
+                names(fi.Name) = If(names.ContainsKey(fi.Name), names(fi.Name), 0) + 1
+                shas(sha(fi.FullName)) = If(shas.ContainsKey(sha(fi.FullName)), shas(sha(fi.FullName)), 0) + 1
+            Next
+            For Each fi As IO.FileInfo In slAllProjectFiles.Values
+                Dim reason As String = "OK"
+                Dim valid As Boolean = Not isInValidName(fi.Name, reason, False)
+                AddRow(fmain.ListViewProjectFiles, fmain.ListViewProjectFilesAll, fi, reason, valid)
+                AddRow(fmain.ListViewDuplicateFileNames, fmain.ListViewDuplicateFileNamesAll, fi, sha(fi.FullName), names(fi.Name) = 1)
+                AddRow(fmain.ListViewDuplicateFileData, fmain.ListViewDuplicateFileDataAll, fi, sha(fi.FullName), shas(sha(fi.FullName)) = 1 Or sha(fi.FullName) = SHA_NOT_COMPUTED)
+                If slCAiCEFileTypes.Contains(Mid(fi.Extension, 2).ToLower) Then AddRow(fmain.ListViewMiscellaneous, Nothing, fi, "CAiCE file", True)
+                If Not DigitalDelivery AndAlso fi.Name.ToLower Like "sheetndx*.htm" Then
+                    AddRow(fmain.ListViewSheetNDX, fmain.ListViewSheetNDXAll, fi, sha(fi.FullName), fi.Name.ToLower Like "sheetndx##.htm")
+                End If
+            Next
+            If Not DigitalDelivery Then LoadRequiredFiles()
+        Catch ex As Exception
+            fmain.StatusBar1.Text = ex.Message
+            Return False
+        Finally
+            fmain.ProgressBar1.Visible = False
+        End Try
+        For Each lv As ListView In lists
+            fmain.LoadComments(lv)
+            NothingToReport(lv)
+        Next
+        Return True
     End Function
+
+    ''' <summary>
+    ''' A row of the file's name, type, folder, size, date and Last. It goes to All (when
+    ''' given), green when OK, and red to Twin too when not; with no All, to Twin alone.
+    ''' </summary>
+    Friend Sub AddRow(ByVal Twin As ListView, ByVal All As ListView, ByVal fi As IO.FileInfo, ByVal Last As String, ByVal OK As Boolean)
+        For Each lv As ListView In {All, Twin}
+            If lv Is Nothing Or (lv Is Twin And OK And All IsNot Nothing) Then Continue For
+            ' A new item for each list: under Mono a clone is drawn at its original's place.
+            Dim lvi As ListViewItem = lv.Items.Add(IO.Path.GetFileNameWithoutExtension(fi.Name))
+            lvi.SubItems.Add(Mid(fi.Extension, 2))
+            lvi.SubItems.Add(MakeRelative(fi.DirectoryName, ""))
+            lvi.SubItems.Add(If(fi.Exists, getSize(fi.FullName), ""))
+            lvi.SubItems.Add(If(fi.Exists, getModDate(fi.FullName), ""))
+            lvi.SubItems.Add(Last)
+            lvi.ForeColor = If(OK, Color.Green, Color.Red)
+        Next
+    End Sub
+
+    ''classic delivery: Index.xml and each file that its File/Info entries name, found or missing
+    Private Sub LoadRequiredFiles()
+        Throw New NotImplementedException
+    End Sub
 
 End Module

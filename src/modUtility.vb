@@ -119,11 +119,11 @@ Module modUtility
         Return Color.FromName(s.Substring(n + 7).TrimEnd("]"c))
     End Function
 
-    ''a fixed dialog centred on its owner
+    ''a fixed dialog centred on the screen
     Friend Sub InitDialog(ByVal f As Form, ByVal Title As String, ByVal Width As Integer, ByVal Height As Integer)
         f.Text = Title
         f.FormBorderStyle = FormBorderStyle.FixedDialog
-        f.StartPosition = FormStartPosition.CenterParent
+        f.StartPosition = FormStartPosition.CenterScreen
         f.MaximizeBox = False
         f.MinimizeBox = False
         f.ClientSize = New Size(Width, Height)

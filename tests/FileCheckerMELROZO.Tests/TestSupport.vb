@@ -76,10 +76,15 @@ Class MessageBoxAnswerer
     Implements IDisposable
     Private WithEvents Tick As New Timer With {.Interval = 50}
     Private ReadOnly Answer As DialogResult
+    Private ReadOnly OnDialog As Action(Of Form)
     Public ReadOnly Shown As New List(Of String)
 
-    Sub New(ByVal Answer As DialogResult)
+    ''' <summary>
+    ''' OnDialog acts on any other modal form of the program, which it must close.
+    ''' </summary>
+    Sub New(ByVal Answer As DialogResult, Optional ByVal OnDialog As Action(Of Form) = Nothing)
         Me.Answer = Answer
+        Me.OnDialog = OnDialog
         Tick.Start()
     End Sub
 
@@ -88,6 +93,9 @@ Class MessageBoxAnswerer
             If f.GetType.Name = "MessageBoxForm" Then
                 Shown.Add(String.Join(" ", f.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) fi.GetValue(f))))
                 f.DialogResult = Answer
+            ElseIf f.Modal AndAlso OnDialog IsNot Nothing Then
+                Shown.Add(f.Text)
+                OnDialog(f)
             End If
         Next
     End Sub
