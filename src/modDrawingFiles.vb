@@ -322,7 +322,7 @@ Module modDrawingFiles
                                 If cd.isCritical Then
                                     ' critical file list- FULL PATH NAME AS KEY
                                     r = (MakeRelative(fi.DirectoryName, "") & "\" & fi.Name).ToLower
-                                    qcr = status
+                                    qcr = slQCRCritical.Item(r)
 
                                     If qcr Is Nothing Then
                                         ' not found

@@ -1,5 +1,5 @@
 Imports QCStandards
-Imports System.Collections.Generic
+
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
