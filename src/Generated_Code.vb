@@ -228,7 +228,7 @@ Public Class ProjectFileKeySheetFilesDgnMetadata
     
     <System.Xml.Serialization.XmlArrayAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified),  _
      System.Xml.Serialization.XmlArrayItemAttribute("ReferenceFile", GetType(ProjectFileKeySheetFilesDgnMetadataReferenceFilesReferenceFile), Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-    Public ReferenceFiles()() As ProjectFileKeySheetFilesDgnMetadataReferenceFilesReferenceFile
+    Public ReferenceFiles() As ProjectFileKeySheetFilesDgnMetadataReferenceFilesReferenceFile
     
     <System.Xml.Serialization.XmlElementAttribute("SheetMetadata", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
     Public SheetMetadata() As ProjectFileKeySheetFilesDgnMetadataSheetMetadata
@@ -251,7 +251,7 @@ Public Class ProjectFileKeySheetFilesComponentMetadata
     
     <System.Xml.Serialization.XmlArrayAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified),  _
      System.Xml.Serialization.XmlArrayItemAttribute("Component", GetType(ProjectFileKeySheetFilesComponentMetadataComponentsComponent), Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=false)>  _
-    Public Components()() As ProjectFileKeySheetFilesComponentMetadataComponentsComponent
+    Public Components() As ProjectFileKeySheetFilesComponentMetadataComponentsComponent
     
     <System.Xml.Serialization.XmlAttributeAttribute()>  _
     Public primary_component As String

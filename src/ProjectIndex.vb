@@ -1,12 +1,27 @@
 ''' <summary>
-''' The classic delivery's project index (Index.xml).
+''' The classic delivery's sheets, as Index.xml's KeySheetFiles list them.
 ''' </summary>
 Public Class PROJECT
+    Public Class Sheet
+        ''the sheet's file, relative to the project folder
+        Public File As String
+        Public SheetNumber As String
+        Public Order As Integer
+        Public Description As String
+    End Class
+    Public Sheets As New List(Of Sheet)
 End Class
 
+''' <summary>
+''' The project's Index.xml, read by Read.
+''' </summary>
 Public Class ProjectAttributeInfo
+    Public Index As ProjectFile
+
+    ''reads the project folder's Index.xml into pai; False when it can't be read
     Public Shared Function Read(ByVal pai As ProjectAttributeInfo) As Boolean
-        Throw New NotImplementedException
+        pai.Index = New ProjectFile().Read(ProjectPath & "Index.xml")
+        Return pai.Index IsNot Nothing
     End Function
 End Class
 

@@ -302,6 +302,7 @@ Partial Public Class frmMain
         Else
             frmProjectType.ShowDialog(Me)
         End If
+        PEDDSFilesFound = HasPeddsFiles(ProjectPath)
         SetProjectType()
         ResetReportTreeView()
         '   Comment File Attributes

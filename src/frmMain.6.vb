@@ -30,7 +30,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub ListViewIndexFilesAll_ColumnClick(ByVal sender As System.Object, _
-                                          ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+                                          ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewIndexFilesAll.ColumnClick
         Try
             Dim t As ListView = CType(sender, ListView)
             Call SortListview(t, e.Column, SortOrder.None)
@@ -742,7 +742,7 @@ Partial Public Class frmMain
     ''' A MenuItem does not toggle its own Checked state, so it is flipped here and the new state is
     ''' passed on.
     ''' </summary>
-    Private Sub MenuItemShowSignedSealed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemShowSignedSealed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemShowSignedSealed.Click
         Dim cMenuItem As MenuItem = CType(sender, MenuItem)
         cMenuItem.Checked = Not cMenuItem.Checked
         If cMenuItem.Checked Then

@@ -29,7 +29,7 @@ Public Class frmProjectType
 
     Private Sub frmProjectType_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         DigitalDelivery = RadioButtonDigital.Checked
-        fmain.MenuItemShowSignedSealed.Visible = DigitalDelivery
+        fmain.MenuItemShowSignedSealed.Visible = Not DigitalDelivery
         fmain.MenuItemDigitalDelivery.Checked = DigitalDelivery
     End Sub
 End Class

@@ -83,7 +83,14 @@ Module modProjectFiles
 
     ''classic delivery: Index.xml and each file that its File/Info entries name, found or missing
     Private Sub LoadRequiredFiles()
-        Throw New NotImplementedException
+        Dim required As New List(Of String) From {"Index.xml"}
+        If PAI IsNot Nothing AndAlso PAI.Index IsNot Nothing AndAlso PAI.Index.File IsNot Nothing Then
+            required.AddRange(PAI.Index.File.Select(Function(i) i.VALUE))
+        End If
+        For Each f As String In required
+            Dim fi As New IO.FileInfo(IO.Path.Combine(ProjectPath, f))
+            AddRow(fmain.ListViewRequiredEDFiles, Nothing, fi, If(fi.Exists, "OK", "Missing"), fi.Exists)
+        Next
     End Sub
 
 End Module
