@@ -386,7 +386,7 @@ Partial Public Class frmMain
     ''' decide between resetting and stopping. Exit Try and caught errors both fall through to the
     ''' line that re-enables it.
     ''' </summary>
-    Private Sub ButtonSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSearch.Click
         Try
             Dim SearchingForAllFileTypes As Boolean = False
             ButtonSearch.Enabled = False
@@ -415,7 +415,7 @@ Partial Public Class frmMain
     ''' While a search is running the Reset button acts as Stop, setting StopProcessing instead of
     ''' clearing the fields.
     ''' </summary>
-    Private Sub ButtonReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReset.Click
         If ButtonSearch.Enabled Then
             Call ResetFileSearch()
         Else
@@ -427,7 +427,7 @@ Partial Public Class frmMain
     ''' Regex type mode swaps the combo for a free-text box and empties it so the placeholder is not
     ''' kept as a pattern.
     ''' </summary>
-    Private Sub CheckBoxREType_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxREType_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxREType.CheckedChanged
         If CheckBoxREType.Checked Then
             ComboBoxTypeFilter.Visible = False
             TextBoxTypeFilter.Visible = True
@@ -444,7 +444,7 @@ Partial Public Class frmMain
     ''' The help form is created lazily and recreated once it has been closed and disposed. Any
     ''' other failure falls back to a short plain-text message.
     ''' </summary>
-    Private Sub ButtonRegExpHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonRegExpHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRegExpHelp.Click
         Try
             fRegExpHelp.Show()
         Catch ex As NullReferenceException
@@ -487,14 +487,14 @@ Partial Public Class frmMain
     ''' Clears the placeholder so the user starts typing a pattern. Validation restores it if the
     ''' box is left empty.
     ''' </summary>
-    Private Sub CheckBoxREName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxREName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxREName.CheckedChanged
         If CheckBoxREName.Checked Then
             TextBoxNameFilter.Text = ""
             TextBoxNameFilter.Focus()
         End If
     End Sub
 
-    Private Sub CheckBoxREText_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxREText_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxREText.CheckedChanged
         If CheckBoxREText.Checked Then
             TextBoxSearchText.Text = ""
             TextBoxSearchText.Focus()
@@ -573,6 +573,10 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub MenuItem1_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Popup
         MenuItemComments.Enabled = TreeViewProject.Nodes.Count > 0
+    End Sub
+
+    Private Sub MenuItemSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSearch.Click
+        TabControlMain.SelectedTab = TabPageFileSearch
     End Sub
 
     Private Sub MenuItemOpenTest()
@@ -729,7 +733,7 @@ Partial Public Class frmMain
     ''' Multiple records per file cannot be combined with searching previous or checked results, so
     ''' both options are cleared and locked.
     ''' </summary>
-    Private Sub CheckBoxAllowMultipleRecords_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxAllowMultipleRecords_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxAllowMultipleRecords.CheckedChanged
         If CheckBoxAllowMultipleRecords.Checked Then
             CheckBoxSearchCheckedFilesOnly.Checked = False
             CheckBoxSearchCheckedFilesOnly.Enabled = False
