@@ -259,6 +259,9 @@ Partial Public Class frmMain
         NothingToReport(ListViewMissing)
         NothingToReport(ListViewExtraneous)
         NothingToReport(ListViewInvalidFolderNames)
+        LoadComments(ListViewMissing)
+        LoadComments(ListViewExtraneous)
+        LoadComments(ListViewInvalidFolderNames)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         StatusBar1.Text = "Ready"
     End Sub

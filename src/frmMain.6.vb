@@ -529,7 +529,9 @@ Partial Public Class frmMain
             ListViewExtraneous.MouseDown,
             ListViewInvalidFolderNames.MouseDown,
             ListViewRequiredEDFiles.MouseDown,
-            ListViewPedds.MouseDown, ListViewSignatureFiles.MouseDown
+            ListViewPedds.MouseDown, ListViewSignatureFiles.MouseDown,
+            ListViewQCReport.MouseDown, ListViewCriticalFileReport.MouseDown,
+            ListViewMiscellaneous.MouseDown, ListViewIndexFiles.MouseDown
         Try
             SelectedListViewItem = CType(sender, ListView).GetItemAt(e.X, e.Y)
         Catch
@@ -573,6 +575,28 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub MenuItem1_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Popup
         MenuItemComments.Enabled = TreeViewProject.Nodes.Count > 0
+    End Sub
+
+    Private Sub MenuItemComment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemComment.Click
+        ListViewComments_DoubleClick(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the processing of the main tab in view again.
+    ''' </summary>
+    Private Sub MenuItemReloadData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemReloadData.Click
+        Select Case True
+            Case TabControlMain.SelectedTab Is TabPageDirectoryStructure
+                LoadProject()
+                Exit Sub
+            Case TabControlMain.SelectedTab Is TabPageProjectFiles
+                TabProjectFiles = False
+            Case TabControlMain.SelectedTab Is TabPageDrawingFiles
+                TabDrawingFiles = False
+            Case TabControlMain.SelectedTab Is TabPagePeddsFiles
+                TabPeddsFiles = False
+        End Select
+        TabControlMain_SelectedIndexChanged(TabControlMain, e)
     End Sub
 
     Private Sub MenuItemSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSearch.Click
@@ -624,7 +648,9 @@ Partial Public Class frmMain
         ListViewDiskFiles.DoubleClick,
         ListViewRequiredEDFiles.DoubleClick,
         ListViewPedds.DoubleClick,
-        ListViewSignatureFiles.DoubleClick
+        ListViewSignatureFiles.DoubleClick,
+        ListViewQCReport.DoubleClick, ListViewCriticalFileReport.DoubleClick,
+        ListViewMiscellaneous.DoubleClick, ListViewIndexFiles.DoubleClick
 
 
         ' A row whose first cell is empty is a parent row and cannot take a comment.
@@ -639,7 +665,7 @@ Partial Public Class frmMain
         Call UpdateSortedList(SelectedListViewItem.ListView, SelectedListViewItem)
     End Sub
 
-    Private Sub MenuItemOpenFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemOpenFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemOpenFile.Click
         Try
             Dim CurrentListViewItem As ListViewItem = SelectedListViewItem
             ' Path is ProjectPath, then the folder column from its third character, then "\", the
@@ -659,7 +685,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub MenuItemOpenFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemOpenFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemOpenFolder.Click
         Try
             Dim tDirectory As New DirectoryInfo(ProjectPath & Mid(SelectedListViewItem.SubItems(1).Text, 3))
             ' The folder opened is taken from column 2 without its first two characters.
@@ -681,7 +707,7 @@ Partial Public Class frmMain
     ''' Comments are applied only while a project is open, by loading the file and then reopening
     ''' the current project.
     ''' </summary>
-    Private Sub MenuItemCommentsOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemCommentsOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemCommentsOpen.Click
         With OpenFileDialogComments
             .Reset()
             .DefaultExt = "cmt"
@@ -701,7 +727,7 @@ Partial Public Class frmMain
             End If
         End With
     End Sub
-    Private Sub MenuItemCommentsSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemCommentsSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemCommentsSaveAs.Click
         Call SaveComments(True)
     End Sub
 
@@ -709,7 +735,7 @@ Partial Public Class frmMain
     ''' Rows with empty text are parent rows, so the open file and open folder items are hidden for
     ''' them.
     ''' </summary>
-    Private Sub ContextMenu1_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ContextMenu1_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextMenu1.Popup
         Try
             If SelectedListViewItem Is Nothing Then
                 MenuItemOpenFile.Visible = False

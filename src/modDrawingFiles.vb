@@ -385,6 +385,8 @@ Module modDrawingFiles
             fmain.ProgressBar1.Visible = False
         End Try
 
+        fmain.LoadComments(fmain.ListViewDrawingFileNames)
+        fmain.LoadComments(fmain.ListViewCriticalFileReport)
         NothingToReport(fmain.ListViewDrawingFileNames)
         NothingToReport(fmain.ListViewCriticalFileReport)
         Return fs

@@ -58,6 +58,14 @@ Module TestSupport
         f.MenuItemFile1.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Types FileName (when given) into an open or save dialog and clicks its button.
+    ''' </summary>
+    Sub ClickFileDialog(ByVal d As Form, ByVal Button As String, Optional ByVal FileName As String = Nothing)
+        If FileName IsNot Nothing Then d.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType Is GetType(ComboBox)).ElementAt(1).Text = FileName
+        d.Controls.OfType(Of Button).First(Function(b) b.Text = Button).PerformClick()
+    End Sub
+
     ''raises a menu's Popup as opening it does
     Sub Popup(ByVal m As MenuItem)
         GetType(MenuItem).GetMethod("OnPopup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, {EventArgs.Empty})
