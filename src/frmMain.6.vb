@@ -306,7 +306,7 @@ Partial Public Class frmMain
     ''' Setting Checked on other nodes below raises AfterCheck again, so the static CanProcess flag
     ''' makes those nested calls skip propagation. They still update the Create Report button.
     ''' </summary>
-    Private Sub TreeViewReports_AfterCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub TreeViewReports_AfterCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeViewReports.AfterCheck
         Dim nTopNode As TreeNode = TreeViewReports.Nodes(0)
         Dim nSelectedNode As TreeNode = e.Node
 
@@ -331,7 +331,7 @@ Partial Public Class frmMain
         ' means at least one node beneath it is checked.
         ButtonCreateReport.Enabled = nTopNode.Checked
     End Sub
-    Private Sub ButtonCreateReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonCreateReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCreateReport.Click
         Call CreateReport()
     End Sub
     ''' <summary>
@@ -597,6 +597,26 @@ Partial Public Class frmMain
                 TabPeddsFiles = False
         End Select
         TabControlMain_SelectedIndexChanged(TabControlMain, e)
+    End Sub
+
+    Private Sub MenuItemReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemReport.Click
+        TabControlMain.SelectedTab = TabPageReports
+    End Sub
+
+    ''' <summary>
+    ''' Selects each main tab in turn, so that each one's processing runs, ending on Reports.
+    ''' </summary>
+    Private Sub MenuItemTestAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTestAll.Click
+        For Each page As TabPage In TabControlMain.TabPages.Cast(Of TabPage).ToArray
+            If page IsNot TabPageReports Then TabControlMain.SelectedTab = page
+            Application.DoEvents()
+        Next
+        TabControlMain.SelectedTab = TabPageReports
+    End Sub
+
+    Private Sub MenuItemOpenAndTestAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemOpenAndTestAll.Click
+        MenuItemOpenTest()
+        If TreeViewProject.Nodes.Count > 0 Then MenuItemTestAll_Click(sender, e)
     End Sub
 
     Private Sub MenuItemSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSearch.Click
