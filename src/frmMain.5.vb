@@ -189,7 +189,7 @@ Partial Public Class frmMain
         frmAbout.Dispose()
     End Sub
 
-    Private Sub MenuItemUserFeedback_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemUserFeedback_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemUserFeedback.Click
         Dim frmFeedback As New frmFeedback
 
         frmFeedback.ShowDialog(Me)

@@ -619,6 +619,15 @@ Partial Public Class frmMain
         If TreeViewProject.Nodes.Count > 0 Then MenuItemTestAll_Click(sender, e)
     End Sub
 
+    ''' <summary>
+    ''' Opens the README that the build copies beside the program.
+    ''' </summary>
+    Private Sub MenuItemReadMeNotes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemReadMeNotes.Click
+        Dim readMe As String = Path.Combine(Application.StartupPath, "README.md")
+        StatusBar1.Text = "External file open for, " & readMe
+        If OpenFileCommand(readMe) Then StatusBar1.Text = "Ready"
+    End Sub
+
     Private Sub MenuItemSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSearch.Click
         TabControlMain.SelectedTab = TabPageFileSearch
     End Sub
