@@ -52,14 +52,7 @@ Module modPeddsFiles
 
     ''a row of name, type, folder and status, to All and, when not OK, red to Twin too
     Private Sub AddPeddsRow(ByVal Twin As ListView, ByVal All As ListView, ByVal fi As IO.FileInfo, ByVal Status As String)
-        For Each lv As ListView In {All, Twin}
-            If lv Is Twin And Status = "OK" Then Continue For
-            Dim lvi As ListViewItem = lv.Items.Add(IO.Path.GetFileNameWithoutExtension(fi.Name))
-            lvi.SubItems.Add(Mid(fi.Extension, 2))
-            lvi.SubItems.Add(MakeRelative(fi.DirectoryName, ""))
-            lvi.SubItems.Add(Status)
-            lvi.ForeColor = If(Status = "OK", Color.Green, Color.Red)
-        Next
+        AddRow(Twin, All, fi, Status = "OK", Status)
     End Sub
 
     ''' <summary>
@@ -88,10 +81,7 @@ Module modPeddsFiles
             fmain.StatusBar1.Text = ex.Message
             Return False
         End Try
-        For Each lv As ListView In lists
-            fmain.LoadComments(lv)
-            NothingToReport(lv)
-        Next
+        FinishLists(lists)
         Return True
     End Function
 
@@ -102,8 +92,7 @@ Module modPeddsFiles
         For Each f As String In Listed.Keys
             AddPeddsRow(fmain.ListViewNotSignedSealed, fmain.ListViewNotSignedSealedAll, New IO.FileInfo(f), If(IO.File.Exists(f & ".sig"), "OK", "Not signed or sealed"))
         Next
-        fmain.LoadComments(fmain.ListViewNotSignedSealed)
-        NothingToReport(fmain.ListViewNotSignedSealed)
+        FinishLists({fmain.ListViewNotSignedSealed})
     End Sub
 
     ''' <summary>
@@ -148,12 +137,7 @@ Module modPeddsFiles
         For Each s As PROJECT.Sheet In fcProject.Sheets
             Dim fi As New IO.FileInfo(IO.Path.Combine(ProjectPath, If(s.File, "")))
             Dim ok As Boolean = s.File IsNot Nothing AndAlso fi.Exists
-            For Each lv As ListView In {fmain.ListViewIndexFilesAll, fmain.ListViewIndexFiles}
-                If lv Is fmain.ListViewIndexFiles And ok Then Continue For
-                Dim lvi As ListViewItem = lv.Items.Add(IO.Path.GetFileNameWithoutExtension(fi.Name))
-                lvi.SubItems.AddRange({Mid(fi.Extension, 2), MakeRelative(fi.DirectoryName, ""), s.SheetNumber, s.Order.ToString, s.Description, If(ok, "OK", "Not found on disk")})
-                lvi.ForeColor = If(ok, Color.Green, Color.Red)
-            Next
+            AddRow(fmain.ListViewIndexFiles, fmain.ListViewIndexFilesAll, fi, ok, s.SheetNumber, s.Order.ToString, s.Description, If(ok, "OK", "Not found on disk"))
         Next
     End Sub
 

@@ -41,12 +41,12 @@ Module modProjectFiles
             For Each fi As IO.FileInfo In slAllProjectFiles.Values
                 Dim reason As String = "OK"
                 Dim valid As Boolean = Not isInValidName(fi.Name, reason, False)
-                AddRow(fmain.ListViewProjectFiles, fmain.ListViewProjectFilesAll, fi, reason, valid)
-                AddRow(fmain.ListViewDuplicateFileNames, fmain.ListViewDuplicateFileNamesAll, fi, sha(fi.FullName), names(fi.Name) = 1)
-                AddRow(fmain.ListViewDuplicateFileData, fmain.ListViewDuplicateFileDataAll, fi, sha(fi.FullName), shas(sha(fi.FullName)) = 1 Or sha(fi.FullName) = SHA_NOT_COMPUTED)
-                If slCAiCEFileTypes.Contains(Mid(fi.Extension, 2).ToLower) Then AddRow(fmain.ListViewMiscellaneous, Nothing, fi, "CAiCE file", True)
+                AddRow(fmain.ListViewProjectFiles, fmain.ListViewProjectFilesAll, fi, valid, FileCells(fi, reason))
+                AddRow(fmain.ListViewDuplicateFileNames, fmain.ListViewDuplicateFileNamesAll, fi, names(fi.Name) = 1, FileCells(fi, sha(fi.FullName)))
+                AddRow(fmain.ListViewDuplicateFileData, fmain.ListViewDuplicateFileDataAll, fi, shas(sha(fi.FullName)) = 1 Or sha(fi.FullName) = SHA_NOT_COMPUTED, FileCells(fi, sha(fi.FullName)))
+                If slCAiCEFileTypes.Contains(Mid(fi.Extension, 2).ToLower) Then AddRow(fmain.ListViewMiscellaneous, Nothing, fi, True, FileCells(fi, "CAiCE file"))
                 If Not DigitalDelivery AndAlso fi.Name.ToLower Like "sheetndx*.htm" Then
-                    AddRow(fmain.ListViewSheetNDX, fmain.ListViewSheetNDXAll, fi, sha(fi.FullName), fi.Name.ToLower Like "sheetndx##.htm")
+                    AddRow(fmain.ListViewSheetNDX, fmain.ListViewSheetNDXAll, fi, fi.Name.ToLower Like "sheetndx##.htm", FileCells(fi, sha(fi.FullName)))
                 End If
             Next
             If Not DigitalDelivery Then LoadRequiredFiles()
@@ -56,28 +56,36 @@ Module modProjectFiles
         Finally
             fmain.ProgressBar1.Visible = False
         End Try
-        For Each lv As ListView In lists
-            fmain.LoadComments(lv)
-            NothingToReport(lv)
-        Next
+        FinishLists(lists)
         Return True
     End Function
 
     ''' <summary>
-    ''' A row of the file's name, type, folder, size, date and Last. It goes to All (when
-    ''' given), green when OK, and red to Twin too when not; with no All, to Twin alone.
+    ''' A row of the file's name, type and folder, then Cells. It goes to All (when given),
+    ''' green when OK, and red to Twin too when not; with no All, to Twin alone.
     ''' </summary>
-    Friend Sub AddRow(ByVal Twin As ListView, ByVal All As ListView, ByVal fi As IO.FileInfo, ByVal Last As String, ByVal OK As Boolean)
+    Friend Sub AddRow(ByVal Twin As ListView, ByVal All As ListView, ByVal fi As IO.FileInfo, ByVal OK As Boolean, ByVal ParamArray Cells() As String)
         For Each lv As ListView In {All, Twin}
             If lv Is Nothing Or (lv Is Twin And OK And All IsNot Nothing) Then Continue For
             ' A new item for each list: under Mono a clone is drawn at its original's place.
             Dim lvi As ListViewItem = lv.Items.Add(IO.Path.GetFileNameWithoutExtension(fi.Name))
             lvi.SubItems.Add(Mid(fi.Extension, 2))
             lvi.SubItems.Add(MakeRelative(fi.DirectoryName, ""))
-            lvi.SubItems.Add(If(fi.Exists, getSize(fi.FullName), ""))
-            lvi.SubItems.Add(If(fi.Exists, getModDate(fi.FullName), ""))
-            lvi.SubItems.Add(Last)
+            lvi.SubItems.AddRange(Cells)
             lvi.ForeColor = If(OK, Color.Green, Color.Red)
+        Next
+    End Sub
+
+    ''a file row's size, date and Last
+    Private Function FileCells(ByVal fi As IO.FileInfo, ByVal Last As String) As String()
+        Return {If(fi.Exists, getSize(fi.FullName), ""), If(fi.Exists, getModDate(fi.FullName), ""), Last}
+    End Function
+
+    ''the rows' comments, and "Nothing to report" in an empty list
+    Friend Sub FinishLists(ByVal Lists() As ListView)
+        For Each lv As ListView In Lists
+            fmain.LoadComments(lv)
+            NothingToReport(lv)
         Next
     End Sub
 
@@ -89,7 +97,7 @@ Module modProjectFiles
         End If
         For Each f As String In required
             Dim fi As New IO.FileInfo(IO.Path.Combine(ProjectPath, f))
-            AddRow(fmain.ListViewRequiredEDFiles, Nothing, fi, If(fi.Exists, "OK", "Missing"), fi.Exists)
+            AddRow(fmain.ListViewRequiredEDFiles, Nothing, fi, fi.Exists, FileCells(fi, If(fi.Exists, "OK", "Missing")))
         Next
     End Sub
 
