@@ -20,6 +20,13 @@ Public Class DirectoriesTests
             Assert.Equal(Color.Green, roadway.ForeColor)
             ' A template folder holding no file is marked as possibly extraneous.
             Assert.Equal(Color.Goldenrod, struct.ForeColor)
+            ' A click on a column sorts on it; a second click reverses the order.
+            f.TabControlFolders.SelectedTab = f.TabPageExtraneousFolders
+            Dim click = Sub() GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ListViewExtraneous, {New ColumnClickEventArgs(0)})
+            click()
+            Assert.Equal({".\bad name", ".\Extra"}, Texts(f.ListViewExtraneous))
+            click()
+            Assert.Equal({".\Extra", ".\bad name"}, Texts(f.ListViewExtraneous))
         End Using
     End Sub
 
