@@ -129,10 +129,14 @@ Module modUtility
         f.ClientSize = New Size(Width, Height)
     End Sub
 
-    ''open a file or folder with the desktop's default program
+    ''open a file or folder with the desktop's default program: xdg-open where the platform is not Windows
     Friend Function OpenFileCommand(ByVal FileName As String) As Boolean
         Try
-            Process.Start(New ProcessStartInfo(FileName) With {.UseShellExecute = True})
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start(New ProcessStartInfo("xdg-open", """" & FileName & """") With {.UseShellExecute = False})
+            Else
+                Process.Start(New ProcessStartInfo(FileName) With {.UseShellExecute = True})
+            End If
             Return True
         Catch
             Return False
