@@ -312,7 +312,7 @@ Partial Public Class frmMain
         Dim fiComments As New System.IO.FileInfo(System.IO.Path.Combine(ProjectPath, "FileChecker.cmt"))
         ' LoadComments clears Comments first, so it is skipped when CommentsImported is True to
         ' keep the imported entries.
-        If Not CommentsImported And fiComments.Exists Then LoadComments(fiComments)
+        If Not CommentsImported Then LoadComments(fiComments)
         LoadProject()
         ' Resetting these flags makes each tab reload for the new project on its next selection.
         TabDirectoryStructure = True

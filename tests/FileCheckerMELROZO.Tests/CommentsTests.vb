@@ -29,7 +29,11 @@ Public Class CommentsTests
             OpenThroughMenu(f, MakeProject("x/", ""))
             Assert.Equal({"ListViewDrawingFileNames+zz_1+dwg+.\drainage = rename it", "ListViewMissing+.\struct = ask the designer"},
                          File.ReadAllLines(Path.Combine(proj, "FileChecker.cmt")))
+            ' A project without FileChecker.cmt starts with no comments, and leaving it asks nothing.
+            Assert.Equal(0, f.Comments.Count)
+            Dim asked = answers.Shown.Count
             OpenThroughMenu(f, proj)
+            Assert.Equal(asked, answers.Shown.Count)
             Dim missing = f.ListViewMissing.Items.Cast(Of ListViewItem).First(Function(i) i.Text = ".\struct")
             Assert.Equal("ask the designer", missing.Tag)
             Assert.Null(f.ListViewMissing.Items.Cast(Of ListViewItem).First(Function(i) i.Text = ".\geotech").Tag)
