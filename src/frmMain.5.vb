@@ -508,7 +508,7 @@ Partial Public Class frmMain
                         If Comments.Contains(strListViewItem) Then
                             Var = Comments.Item(strListViewItem).ToString
                             lvi.Tag = Var.Trim
-                            lvi.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+                            lvi.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
                         Else
                             ' Items without a comment get the list's own background, which clears
                             ' any highlight from an earlier load.

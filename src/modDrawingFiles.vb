@@ -300,7 +300,7 @@ Module modDrawingFiles
                         If Not lvi_ck.ForeColor.Equals(Color.Green) Then
                             ' A ListViewItem can belong to only one ListView, so the copy goes
                             ' to the filtered list and the original to the full list.
-                            fmain.ListViewDrawingFileNames.Items.Add(lvi_ck.Clone)
+                            fmain.ListViewDrawingFileNames.Items.Add(CopyItem(lvi_ck))
                         End If
 
                         ' include this file in all 

@@ -179,9 +179,9 @@ Module modFileSearch
                                 End Try
                                 ''set up list view line
                                 li = New ListViewItem
-                                ' Clone gives each row its own copy of the file columns; adding
+                                ' CopyItem gives each row its own copy of the file columns; adding
                                 ' the same item twice would fail.
-                                li = DirectCast(SearchLVI.Clone, ListViewItem)
+                                li = CopyItem(SearchLVI)
                                 FilePos = DirectCast(obj2, FilePosition)
                                 li.SubItems.Add(FilePos.Row.ToString)
                                 li.SubItems.Add(FilePos.Col.ToString)

@@ -91,6 +91,15 @@ Module modUtility
         End Function
     End Class
 
+    ''' <summary>
+    ''' A new row with the item's texts, colours and tag, for another list: under Mono a row made
+    ''' by Clone draws its cells at the original's place.
+    ''' </summary>
+    Friend Function CopyItem(ByVal lvi As ListViewItem) As ListViewItem
+        Dim texts() As String = lvi.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray
+        Return New ListViewItem(texts, -1, lvi.ForeColor, lvi.BackColor, lvi.Font) With {.Tag = lvi.Tag}
+    End Function
+
     ''the file's SHA-1 in hex, or SHA_NOT_COMPUTED when it can't be read
     Friend Function GetSHA(ByVal fi As IO.FileInfo) As String
         Try

@@ -36,6 +36,7 @@ Public Class CommentsTests
             Assert.Equal(asked, answers.Shown.Count)
             Dim missing = f.ListViewMissing.Items.Cast(Of ListViewItem).First(Function(i) i.Text = ".\struct")
             Assert.Equal("ask the designer", missing.Tag)
+            Assert.Equal(Color.FromArgb(230, 255, 255), missing.BackColor)
             Assert.Null(f.ListViewMissing.Items.Cast(Of ListViewItem).First(Function(i) i.Text = ".\geotech").Tag)
             f.TabControlMain.SelectedTab = f.TabPageDrawingFiles
             Assert.Equal("rename it", f.ListViewDrawingFileNames.Items(0).Tag)

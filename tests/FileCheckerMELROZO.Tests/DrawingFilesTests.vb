@@ -62,6 +62,7 @@ Public Class DrawingFilesTests
             ' The prefix-digit warning follows the matched name.
             Assert.Equal("  sig; Prefix digit(s) may not be allowed", Row(f.ListViewDrawingFileNamesAll, "12sig").SubItems(4).Text)
             Assert.Equal(5, f.ListViewDrawingFileNames.Items.Count)
+            AssertCellsOnTheirRows(f.ListViewDrawingFileNames)
         End Using
     End Sub
 

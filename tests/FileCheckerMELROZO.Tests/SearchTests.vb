@@ -70,6 +70,7 @@ Public Class SearchTests
             Search(f, Type:="dgn", Text:="line")
             Assert.Equal({"1:1", "2:5", "2:10"}, f.ListViewSearchResults.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(6).Text & ":" & i.SubItems(7).Text).ToArray)
             Assert.Equal("3 records found in  1 file.", f.StatusBar1.Text)
+            AssertCellsOnTheirRows(f.ListViewSearchResults)
         End Using
     End Sub
 

@@ -71,6 +71,13 @@ Module TestSupport
         GetType(MenuItem).GetMethod("OnPopup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, {EventArgs.Empty})
     End Sub
 
+    ''each row's cells are drawn on the row itself
+    Sub AssertCellsOnTheirRows(ByVal lv As ListView)
+        For Each lvi As ListViewItem In lv.Items
+            Assert.All(lvi.SubItems.Cast(Of ListViewItem.ListViewSubItem), Sub(s) Assert.Equal(lvi.Bounds.Top, s.Bounds.Top))
+        Next
+    End Sub
+
     Function Texts(ByVal lv As ListView, Optional ByVal Column As Integer = 0) As String()
         Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Column).Text).ToArray
     End Function
