@@ -188,10 +188,10 @@ Module modMain
     End Function
 
     Friend Sub MainStartup()
-        ' The whole command line is taken as one path, so an unquoted path with spaces stays in
-        ' one piece.
+        ' The whole command line, less the quotes around it, is taken as one path, so a path
+        ' with spaces stays in one piece.
         ProjectPath = Command()
-        ProjectPath = AppendSlash(ProjectPath.Trim)
+        ProjectPath = AppendSlash(ProjectPath.Trim.Trim(""""c))
         MyAppPath = Application.StartupPath
 
         If ProjectPath <> "" Then
@@ -291,7 +291,7 @@ Module modMain
                     If buffer <> "" Then
                         ''zero based array (0,1)
                         ''0 = folder name, 1 = level
-                        s = buffer.Split(" ".ToCharArray)
+                        s = buffer.Split(" ".ToCharArray, 2)
                         Try
                             itemCount = s.Length
                             If itemCount = 2 Then

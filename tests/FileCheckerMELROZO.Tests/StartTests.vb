@@ -12,4 +12,15 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Sub ATemplateFolderWhoseNameHasASpaceIsAStandardFolder()
+        Environment.SetEnvironmentVariable(FileCheckerMELROZO.My.MySettings.Default.PELTELIN_SERVER, MakeProject("PELTELIN Project Template/traffic studies/", ""))
+        alStandardFolders.Clear()
+        slCAiCEFileTypes.Clear()
+        Using answers As New MessageBoxAnswerer(DialogResult.OK)
+            MainStartup()
+        End Using
+        Assert.Equal({"traffic studies"}, alStandardFolders.Cast(Of StandardFolder).Select(Function(s) s.Name).ToArray)
+    End Sub
+
 End Class
