@@ -263,16 +263,18 @@ Module modDrawingFiles
                             co = Color.Green
                         End If
                         ' The prefix-digit check runs only when the name check did not already
-                        ' give Red.
+                        ' give Red. Its warning goes before the "*" names, into the status.
                         If co.Equals(Color.Red) Then
                             If status = "" Or status = "Verify - *" Then status = "Non-standard DGN file name; *"
                         Else
-                            co = isDigitWarning(fi, status, co)
+                            Dim dw As String = ""
+                            co = isDigitWarning(fi, dw, co)
+                            status = status.Insert(InStr(status & "*", "*") - 1, dw)
                         End If
                         lvi_ck.ForeColor = co
                         ' Example: "OK - Matched in X list; *abc; " gives col "abc" and status
                         ' "OK - Matched in X list." A trailing "*" leaves col empty, so the
-                        ' length-2 Mid throws and col becomes "No Match".
+                        ' length-2 Mid throws and col becomes "No Match". With no "*", col is empty.
                         n = InStr(status, "*")
 
                         Try
@@ -281,7 +283,7 @@ Module modDrawingFiles
                         Catch ex As Exception
                             col = "No Match"
                         Finally
-                            If n > 0 Then status = Mid(status, 1, n - 1)
+                            If n > 0 Then status = Mid(status, 1, n - 1) Else col = ""
                         End Try
 
                         Try
@@ -439,7 +441,7 @@ Module modDrawingFiles
                         Catch ex As Exception
                             wild = "Ref. file error: " & ex.Message & " for " & rf1 & "; "
                         End Try
-                        lvi.ForeColor = Color.Red
+                        If wild <> "" Then lvi.ForeColor = Color.Red
                         EC &= wild
                     Else
                         ' case of a full path reference
@@ -944,17 +946,17 @@ Module modDrawingFiles
                 ' so each line fills one field.
                 ix = InStr(InputString, REPORT_DATE, CompareMethod.Text)
                 If ix > 0 Then
-                    ' InStr is 1-based and Substring 0-based, so this skips the space after
-                    ' the label. Example: "Rule: X" gives ix 1, pos 6, value "X".
+                    ' InStr and Mid are 1-based, so Mid from pos + 1 skips the space after
+                    ' the label. Example: "Rule: X" gives ix 1, pos 6, value "X"; "Rule:" gives "".
                     pos = ix + REPORT_DATE.Length
-                    ds = InputString.Substring(pos)
+                    ds = Mid(InputString, pos + 1)
                     GoTo finished
                 End If
 
                 ix = InStr(InputString, REPORT_RUN_BY, CompareMethod.Text)
                 If ix > 0 Then
                     pos = ix + REPORT_RUN_BY.Length
-                    mds = InputString.Substring(pos)
+                    mds = Mid(InputString, pos + 1)
                     GoTo finished
                 End If
 
@@ -969,7 +971,7 @@ Module modDrawingFiles
                     If ep > 0 Then
                         rd.FileName = InputString.Substring(pos, ep - pos) ' FILENAME used here
                     Else
-                        rd.FileName = InputString.Substring(pos) ' FILENAME used here
+                        rd.FileName = Mid(InputString, pos + 1) ' FILENAME used here
                     End If
                     GoTo finished
                 End If
@@ -984,7 +986,7 @@ Module modDrawingFiles
                         rd.Compliance = InputString.Substring(pos, ep - pos)
                         rd.Status = InputString.Substring(ep) ' also available if needed
                     Else
-                        rd.Compliance = InputString.Substring(pos)
+                        rd.Compliance = Mid(InputString, pos + 1)
                     End If
                     GoTo finished
                 End If
@@ -993,21 +995,21 @@ Module modDrawingFiles
                 ix = InStr(InputString, RULE, CompareMethod.Text)
                 If ix > 0 Then
                     pos = ix + RULE.Length
-                    rd.Rule = InputString.Substring(pos)
+                    rd.Rule = Mid(InputString, pos + 1)
                     GoTo finished
                 End If
 
                 ix = InStr(InputString, MODIFIED_BY, CompareMethod.Text)
                 If ix > 0 Then
                     pos = ix + MODIFIED_BY.Length
-                    rd.ModifiedBy = InputString.Substring(pos)
+                    rd.ModifiedBy = Mid(InputString, pos + 1)
                     GoTo finished
                 End If
 
                 ix = InStr(InputString, MODIFIED_DATE, CompareMethod.Text)
                 If ix > 0 Then
                     pos = ix + MODIFIED_DATE.Length
-                    a = InputString.Substring(pos)
+                    a = Mid(InputString, pos + 1)
                     ' Only the modified-date line closes a record. A report without it adds no
                     ' rows.
                     rr = True
@@ -1144,6 +1146,7 @@ BadPath:
             sr.Close()
 
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
             Return False
         Finally
             ' Runs in Finally so comments are loaded even when reading the report fails.

@@ -5,7 +5,7 @@ Public Class DrawingFilesTests
         "Filename: C:\Jobs\Proj\roadway\rdpl01.dwg : checked" & vbLf & "Compliance: 85% (Fail)" & vbLf & _
         "Rule: roadway.rul" & vbLf & "Last Modified By: jdoe" & vbLf & "Last Modified Date: 2026-11-30 09:00" & vbLf & _
         "Filename: C:\Jobs\Proj\roadway\missing01.dwg" & vbLf & "Compliance: 100%" & vbLf & _
-        "Rule: roadway.rul" & vbLf & "Last Modified By: jdoe" & vbLf & "Last Modified Date: 2026-11-30 09:00" & vbLf
+        "Rule:" & vbLf & "Last Modified By: jdoe" & vbLf & "Last Modified Date: 2026-11-30 09:00" & vbLf
 
     Private Function Row(ByVal lv As ListView, ByVal Name As String) As ListViewItem
         Return lv.Items.Cast(Of ListViewItem).First(Function(i) i.Text = Name)
@@ -13,7 +13,7 @@ Public Class DrawingFilesTests
 
     ''' <summary>
     ''' rdpl%% is critical with a 90% threshold; its QC report says 85%. gen%% is critical and
-    ''' has no QC report.
+    ''' has no QC report. missing01's rule line has a label and no text.
     ''' </summary>
     <Fact>
     Sub DrawingFilesTabReadsQCReportsAndListsCriticalFiles()
@@ -29,6 +29,7 @@ Public Class DrawingFilesTests
             Assert.Equal(Color.Red, qc.ForeColor)
             Dim gone = Row(f.ListViewQCReport, "missing01")
             Assert.Equal("Not found on disk; QC data not found for discipline\file.", gone.SubItems(8).Text)
+            Assert.Equal("", gone.SubItems(7).Text)
             Assert.Equal("File Compliance percent < 90%.", Row(f.ListViewCriticalFileReport, "rdpl01").SubItems(3).Text)
             Assert.Equal(Color.Red, Row(f.ListViewCriticalFileReport, "rdpl01").ForeColor)
             Dim noQC = Row(f.ListViewCriticalFileReport, "gen01")
@@ -49,7 +50,7 @@ Public Class DrawingFilesTests
                 {"rdpr02", Tuple.Create("Verify - Found in ROADWAY discipline list.", Color.Goldenrod)},
                 {"b12gen01", Tuple.Create("Verify - Found in STRUCT discipline list.", Color.Goldenrod)},
                 {"cm_lee", Tuple.Create("OK - Matched as expected, County Map.", Color.Green)},
-                {"12sig", Tuple.Create("OK - Matched as expected in SIGNALS discipline list.", Color.Goldenrod)},
+                {"12sig", Tuple.Create("OK - Matched as expected in SIGNALS discipline list; Prefix digit(s) may not be allowed.", Color.Goldenrod)},
                 {"zz", Tuple.Create("Verify - Non-standard DGN file name.", Color.Red)},
                 {"model", Tuple.Create("OK - 3D Deliverables File.", Color.Green)}}
             Assert.Equal(expect.Count, f.ListViewDrawingFileNamesAll.Items.Count)
@@ -59,8 +60,8 @@ Public Class DrawingFilesTests
                 Assert.Equal(e.Value.Item2, lvi.ForeColor)
             Next
             Assert.Equal("rdpl", Row(f.ListViewDrawingFileNamesAll, "rdpl01").SubItems(4).Text)
-            ' The prefix-digit warning follows the matched name.
-            Assert.Equal("  sig; Prefix digit(s) may not be allowed", Row(f.ListViewDrawingFileNamesAll, "12sig").SubItems(4).Text)
+            ' The prefix-digit warning goes to the status, not to the matched name.
+            Assert.Equal("  sig", Row(f.ListViewDrawingFileNamesAll, "12sig").SubItems(4).Text)
             Assert.Equal(5, f.ListViewDrawingFileNames.Items.Count)
             AssertCellsOnTheirRows(f.ListViewDrawingFileNames)
         End Using
