@@ -18,6 +18,7 @@ Partial Public Class frmMain
 
         Try
             TabPageFileDistribution.SuspendLayout()
+            For Each c As Control In TabPageFileDistribution.Controls.Cast(Of Control).ToArray : c.Dispose() : Next
             TabPageFileDistribution.Controls.Clear()
             SetupDistributionTab()
 
