@@ -29,7 +29,7 @@ Namespace Global.QCStandards
         ''' Reads one worksheet per discipline: Name | Description | Critical | Compliance
         ''' Threshold, from row 2 on.
         ''' </summary>
-        Public Shared Function LoadComplianceDataXSLX(ByVal FileName As String) As Boolean
+        Public Shared Function LoadComplianceDataXLSX(ByVal FileName As String) As Boolean
             Filenames.Clear()
             Try
                 Using wb As New XLWorkbook(FileName)

@@ -229,7 +229,7 @@ Module modMain
         ' With SitePath empty, Combine returns just the file name, which resolves against the
         ' current directory.
         Dim PELTELINStandardsFile As String = IO.Path.Combine(SitePath, My.Settings.PELTELIN_COMPLIANCE_DATA)
-        If Not ComplianceData.LoadComplianceDataXSLX(PELTELINStandardsFile) Then
+        If Not ComplianceData.LoadComplianceDataXLSX(PELTELINStandardsFile) Then
             MsgBox("Could not load file MasterStandards.xlsx.", MsgBoxStyle.Critical)
         End If
 
