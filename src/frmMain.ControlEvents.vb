@@ -216,11 +216,11 @@ Partial Public Class frmMain
                 ' its normalisation.
                 Select Case cControl.Name
                     Case "TextBoxNameFilter"
-                        CType(sender, TextBox).Text = "[All Names]"
+                        cControl.Text = "[All Names]"
                     Case "ComboBoxTypeFilter"
-                        CType(sender, ComboBox).Text = "[All Types]"
+                        cControl.Text = "[All Types]"
                     Case "TextBoxSearchText"
-                        CType(sender, TextBox).Text = "[Ignore Text]"
+                        cControl.Text = "[Ignore Text]"
                 End Select
             Else
                 Select Case cControl.Name
@@ -687,7 +687,6 @@ Partial Public Class frmMain
             MsgBox("You can place a comment on this row. Design Name rows, only.")
             Exit Sub
         End If
-        Dim cFrm As New frmComment
         frmComment.ShowDialog(SelectedListViewItem)
         ' The sorted list behind the row's own ListView is updated after the comment dialog
         ' closes.
@@ -716,9 +715,8 @@ Partial Public Class frmMain
 
     Private Sub MenuItemOpenFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemOpenFolder.Click
         Try
-            Dim tDirectory As New DirectoryInfo(ProjectPath & Mid(SelectedListViewItem.SubItems(1).Text, 3))
             ' The folder opened is taken from column 2 without its first two characters.
-            tDirectory = New DirectoryInfo(ProjectPath & Mid(SelectedListViewItem.SubItems(2).Text, 3))
+            Dim tDirectory As New DirectoryInfo(ProjectPath & Mid(SelectedListViewItem.SubItems(2).Text, 3))
 
             If tDirectory.Exists Then
                 StatusBar1.Text = "External folder open for, " & tDirectory.FullName

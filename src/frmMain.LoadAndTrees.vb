@@ -3,7 +3,6 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private pxn As TreeNode
     Friend LabelFiles As System.Windows.Forms.Label
     Friend LabelRelativenumberoffiles As System.Windows.Forms.Label
     Friend LabelPercentageoffiles As System.Windows.Forms.Label
@@ -197,8 +196,6 @@ Partial Public Class frmMain
                 ptn.Nodes.Add(TK.Signature_Files.ToString, Titles(18))
                 ptn.Nodes.Add(TK.Disk_Files.ToString, Titles(19))
                 ptn.Nodes.Add(TK.Index_Files.ToString, Titles(20))
-                ' pxn keeps the PEDDS group node for later use by the form.
-                pxn = ptn
                 'SEARCH FILES
                 ptn = phtn.Nodes.Add(TK.File_Search.ToString, Titles(23))
                 ptn.Tag = False

@@ -2,14 +2,12 @@ Option Strict Off
 Option Explicit On
 
 Imports System.IO
-Imports QCSharps
-Imports QCSharps.EventsModule
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Function LoadFileDistribution() As Boolean
-        Dim i As Integer, j As Integer
+        Dim j As Integer
         Dim LargestFolder As Integer, CurrentFolderCount As Integer
         Dim Percent As Integer, OffsetTop As Integer, OffsetLeft As Integer
         Dim sFile As New System.Drawing.Size, sProgress As System.Drawing.Size
@@ -53,7 +51,7 @@ Partial Public Class frmMain
             j = 1
             ' The index of the last child plus 1 is the number of child folders. A root with no
             ' children has no LastNode, so this throws and the method returns False.
-            NodeCount = CInt(fmain.TreeViewProject.Nodes.Item(0).LastNode.Index) + 1
+            NodeCount = fmain.TreeViewProject.Nodes.Item(0).LastNode.Index + 1
 
             ' ReDim (NodeCount) gives slots 0 to NodeCount. Slot 0 stays empty because the
             ' designer controls act as row 0 for the root folder, and the loops below start at 1.
@@ -82,7 +80,6 @@ Partial Public Class frmMain
             Next
 
             OffsetTop = LabelFileFD.Top
-            OffsetLeft = sFile.Height
             OffsetLeft = 0
 
             System.Windows.Forms.Application.DoEvents()
@@ -509,7 +506,7 @@ Partial Public Class frmMain
                         If Comments.Contains(strListViewItem) Then
                             Var = Comments.Item(strListViewItem).ToString
                             lvi.Tag = Var.Trim
-                            lvi.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+                            lvi.BackColor = System.Drawing.Color.FromArgb(255, 230, 255, 255)
                         Else
                             ' Items without a comment get the list's own background, which clears
                             ' any highlight from an earlier load.

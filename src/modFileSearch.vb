@@ -178,7 +178,6 @@ Module modFileSearch
                                     Records += 1
                                 End Try
                                 ''set up list view line
-                                li = New ListViewItem
                                 ' CopyItem gives each row its own copy of the file columns; adding
                                 ' the same item twice would fail.
                                 li = CopyItem(SearchLVI)
