@@ -163,41 +163,41 @@ Partial Public Class frmMain
             With TreeViewReports
                 .Nodes.Clear()
                 .ShowRootLines = False
-                phtn = .Nodes.Add(TK.Reports.ToString, Titles(24))
+                phtn = .Nodes.Add(TK.Reports.ToString, Titles(TK.Reports))
                 phtn.Tag = False
                 'Directory structure
-                ptn = phtn.Nodes.Add(TK.Directory_Structure.ToString, Titles(3))
+                ptn = phtn.Nodes.Add(TK.Directory_Structure.ToString, Titles(TK.Directory_Structure))
                 ptn.Tag = False
-                ptn.Nodes.Add(TK.Missing_Folders.ToString, Titles(0))
-                ptn.Nodes.Add(TK.Non_Standard_Folder_Names.ToString, Titles(1))
-                ptn.Nodes.Add(TK.Invalid_Folder_Names.ToString, Titles(2))
+                ptn.Nodes.Add(TK.Missing_Folders.ToString, Titles(TK.Missing_Folders))
+                ptn.Nodes.Add(TK.Non_Standard_Folder_Names.ToString, Titles(TK.Non_Standard_Folder_Names))
+                ptn.Nodes.Add(TK.Invalid_Folder_Names.ToString, Titles(TK.Invalid_Folder_Names))
                 'Project Files
-                ptn = phtn.Nodes.Add(TK.Project_Files.ToString, Titles(10))
+                ptn = phtn.Nodes.Add(TK.Project_Files.ToString, Titles(TK.Project_Files))
                 ptn.Tag = False
-                ptn.Nodes.Add(TK.Required_ED_Files.ToString, Titles(4))
-                ptn.Nodes.Add(TK.SheetNDX_Files.ToString, Titles(5))
-                ptn.Nodes.Add(TK.Invalid_File_Names.ToString, Titles(6))
-                ptn.Nodes.Add(TK.Duplicate_File_Names.ToString, Titles(7))
-                ptn.Nodes.Add(TK.Duplicate_File_Data.ToString, Titles(8))
-                ptn.Nodes.Add(TK.Miscellaneous.ToString, Titles(9))
+                ptn.Nodes.Add(TK.Required_ED_Files.ToString, Titles(TK.Required_ED_Files))
+                ptn.Nodes.Add(TK.SheetNDX_Files.ToString, Titles(TK.SheetNDX_Files))
+                ptn.Nodes.Add(TK.Invalid_File_Names.ToString, Titles(TK.Invalid_File_Names))
+                ptn.Nodes.Add(TK.Duplicate_File_Names.ToString, Titles(TK.Duplicate_File_Names))
+                ptn.Nodes.Add(TK.Duplicate_File_Data.ToString, Titles(TK.Duplicate_File_Data))
+                ptn.Nodes.Add(TK.Miscellaneous.ToString, Titles(TK.Miscellaneous))
                 'Drawing files
-                ptn = phtn.Nodes.Add(TK.Drawing_Files.ToString, Titles(15))
+                ptn = phtn.Nodes.Add(TK.Drawing_Files.ToString, Titles(TK.Drawing_Files))
                 ptn.Tag = False
-                ptn.Nodes.Add(TK.Non_Standard_File_Names.ToString, Titles(11))
+                ptn.Nodes.Add(TK.Non_Standard_File_Names.ToString, Titles(TK.Non_Standard_File_Names))
                 ' Unlike its sibling leaves, this node gets an explicit Tag of False.
-                prtn = ptn.Nodes.Add(TK.Quality_Control_Reports.ToString, Titles(12))
+                prtn = ptn.Nodes.Add(TK.Quality_Control_Reports.ToString, Titles(TK.Quality_Control_Reports))
                 prtn.Tag = False
-                ptn.Nodes.Add(TK.Critical_Files.ToString, Titles(13))
-                ptn.Nodes.Add(TK.Design_Attributes.ToString, Titles(14))
+                ptn.Nodes.Add(TK.Critical_Files.ToString, Titles(TK.Critical_Files))
+                ptn.Nodes.Add(TK.Design_Attributes.ToString, Titles(TK.Design_Attributes))
                 'PEDDS files
-                ptn = phtn.Nodes.Add(TK.Pedds_Files.ToString, Titles(22))
+                ptn = phtn.Nodes.Add(TK.Pedds_Files.ToString, Titles(TK.Pedds_Files))
                 ptn.Tag = False
-                ptn.Nodes.Add(TK.Manifest_Files.ToString, Titles(17))
-                ptn.Nodes.Add(TK.Signature_Files.ToString, Titles(18))
-                ptn.Nodes.Add(TK.Disk_Files.ToString, Titles(19))
-                ptn.Nodes.Add(TK.Index_Files.ToString, Titles(20))
+                ptn.Nodes.Add(TK.Manifest_Files.ToString, Titles(TK.Manifest_Files))
+                ptn.Nodes.Add(TK.Signature_Files.ToString, Titles(TK.Signature_Files))
+                ptn.Nodes.Add(TK.Disk_Files.ToString, Titles(TK.Disk_Files))
+                ptn.Nodes.Add(TK.Index_Files.ToString, Titles(TK.Index_Files))
                 'SEARCH FILES
-                ptn = phtn.Nodes.Add(TK.File_Search.ToString, Titles(23))
+                ptn = phtn.Nodes.Add(TK.File_Search.ToString, Titles(TK.File_Search))
                 ptn.Tag = False
                 ' Only the first root node is expanded, which is the Reports node added above.
                 .Nodes.Item(0).ExpandAll()
