@@ -8,11 +8,11 @@ Partial Public Class frmMain
 
     Private Function LoadFileDistribution() As Boolean
         Dim j As Integer
-        Dim LargestFolder As Integer, CurrentFolderCount As Integer
+        Dim FolderFiles As Integer, CurrentFolderCount As Integer
         Dim Percent As Integer, OffsetTop As Integer, OffsetLeft As Integer
         Dim sFile As New System.Drawing.Size, sProgress As System.Drawing.Size
         Dim sPercent As System.Drawing.Size, sFiles As System.Drawing.Size
-        Dim NodeCount As Integer, NodesLoaded As Integer, oNode As TreeNode
+        Dim NodeCount As Integer, LargestFolderFiles As Integer, oNode As TreeNode
 
         Try
             TabPageFileDistribution.SuspendLayout()
@@ -20,7 +20,7 @@ Partial Public Class frmMain
             TabPageFileDistribution.Controls.Clear()
             SetupDistributionTab()
 
-            LargestFolder = 0
+            FolderFiles = 0
             Percent = 0
             sFile = New System.Drawing.Size(LabelFileFD.Width, LabelFileFD.Height)
             sProgress = New System.Drawing.Size(ProgressBarFD.Width, ProgressBarFD.Height)
@@ -32,21 +32,21 @@ Partial Public Class frmMain
 
             ' The node Tag holds the file count as text. Option Strict Off converts it to Integer,
             ' and a non-numeric Tag throws into the Catch.
-            LargestFolder = fmain.TreeViewProject.Nodes.Item(0).Tag.ToString
+            FolderFiles = fmain.TreeViewProject.Nodes.Item(0).Tag.ToString
             ' This is floating division, then CInt rounds to nearest with halves to even. 3 of 400
             ' files gives 0.75 and shows 1; 1 of 400 gives 0.25 and shows "<1". A zero total makes
             ' the quotient NaN or infinite, so CInt throws and the Catch returns False.
-            Percent = CInt(LargestFolder * 100 / TotalProjectFiles)
+            Percent = CInt(FolderFiles * 100 / TotalProjectFiles)
             LabelFileFD.Text = ".\"
             ' Value must lie between 0 and TotalProjectFiles, or the setter throws and the method
             ' returns False.
-            ProgressBarFD.Value = LargestFolder
+            ProgressBarFD.Value = FolderFiles
             If Percent = 0 Then
                 LabelFilePercentFD.Text = "<1"
             Else
                 LabelFilePercentFD.Text = Percent.ToString
             End If
-            LabelFilesFD.Text = LargestFolder.ToString
+            LabelFilesFD.Text = FolderFiles.ToString
 
             j = 1
             ' The index of the last child plus 1 is the number of child folders. A root with no
@@ -60,7 +60,7 @@ Partial Public Class frmMain
             ReDim LabelFilePercentFDx(NodeCount)
             ReDim LabelFilesFDx(NodeCount)
 
-            NodesLoaded = 0
+            LargestFolderFiles = 0
             CurrentFolderCount = 0
 
             ' This first pass finds the largest child folder count, so every bar shares that
@@ -70,11 +70,11 @@ Partial Public Class frmMain
 
                 Try
                     CurrentFolderCount = oNode.Tag.ToString
-                    If CurrentFolderCount > NodesLoaded Then
-                        NodesLoaded = CurrentFolderCount
+                    If CurrentFolderCount > LargestFolderFiles Then
+                        LargestFolderFiles = CurrentFolderCount
                     End If
                 Catch
-                    NodesLoaded = TotalProjectFiles
+                    LargestFolderFiles = TotalProjectFiles
                     Exit For
                 End Try
             Next
@@ -120,9 +120,9 @@ Partial Public Class frmMain
                 ProgressBarFDx(j).Minimum = 0
                 ' The Maximum is the largest child count found above, so the Value set below stays
                 ' in range.
-                ProgressBarFDx(j).Maximum = NodesLoaded
-                LargestFolder = oNode.Tag.ToString
-                ProgressBarFDx(j).Value = LargestFolder
+                ProgressBarFDx(j).Maximum = LargestFolderFiles
+                FolderFiles = oNode.Tag.ToString
+                ProgressBarFDx(j).Value = FolderFiles
 
                 OffsetLeft = LabelFilePercentFD.Left
                 LabelFilePercentFDx(j).BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
@@ -135,7 +135,7 @@ Partial Public Class frmMain
                 ' Percent is of all project files, while the bar is scaled to the largest folder.
                 ' With 50 files here, 100 in the largest folder and 200 in total, the bar is half
                 ' full and the label shows 25.
-                Percent = CInt(LargestFolder * 100 / TotalProjectFiles)
+                Percent = CInt(FolderFiles * 100 / TotalProjectFiles)
                 If Percent = 0 Then
                     LabelFilePercentFDx(j).Text = "<1"
                 Else
@@ -151,7 +151,7 @@ Partial Public Class frmMain
                 LabelFilesFDx(j).Size = sFiles
                 LabelFilesFDx(j).TabStop = False
 
-                LabelFilesFDx(j).Text = LargestFolder.ToString
+                LabelFilesFDx(j).Text = FolderFiles.ToString
                 LabelFilesFDx(j).TextAlign = System.Drawing.ContentAlignment.MiddleRight
                 j = j + 1
 
