@@ -8,19 +8,9 @@ Imports System.Security
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' These are WithEvents so that Handles clauses elsewhere in this partial class can bind to
-    ''' them. Renaming a field breaks every Handles clause that names it. Assigning a new instance
-    ''' moves those handlers off the old control and onto the new one.
-    ''' </summary>
     Friend WithEvents ListViewDrawingFileNames As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeaderMSFileName As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeaderMSFolderName As System.Windows.Forms.ColumnHeader
-    ''' <summary>
-    ''' This is a separate control from ListViewDrawingFileNames. A ListViewItem belongs to only one
-    ''' ListView at a time, and adding an item that another list still owns throws. Each list needs
-    ''' its own items.
-    ''' </summary>
     Friend WithEvents ListViewDrawingFileNamesAll As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
@@ -38,10 +28,6 @@ Partial Public Class frmMain
     Friend WithEvents ColumnHeaderPeddsFolderPath As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeaderPeddsStatus As System.Windows.Forms.ColumnHeader
     Friend WithEvents ListViewPedds As System.Windows.Forms.ListView
-    ''' <summary>
-    ''' The number in a ColumnHeader name means nothing. Its position in the ListView's Columns
-    ''' collection decides which SubItems entry it shows.
-    ''' </summary>
     Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
@@ -78,10 +64,6 @@ Partial Public Class frmMain
     Friend WithEvents TextBoxSearchText As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxNameFilter As System.Windows.Forms.TextBox
     Friend WithEvents ComboBoxTypeFilter As System.Windows.Forms.ComboBox
-    ''' <summary>
-    ''' One ToolTip component can serve any number of controls through SetToolTip, so no control
-    ''' needs its own.
-    ''' </summary>
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents ColumnHeader36 As System.Windows.Forms.ColumnHeader
     Friend WithEvents CheckBoxSearchPreviousResults As System.Windows.Forms.CheckBox

@@ -3,9 +3,6 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Each flag starts False for every new form.
-    ''' </summary>
     Public TabDirectoryStructure As Boolean = False
     Public TabProjectFiles As Boolean = False
     Public TabDrawingFiles As Boolean = False
@@ -13,30 +10,14 @@ Partial Public Class frmMain
     Public TabQCReport As Boolean = False
     Public TabFileSearch As Boolean = False
     Public TabFileDistribution As Boolean = False
-    ''' <summary>
-    ''' This is a new, parentless control created when the form is built, before InitializeComponent
-    ''' runs.
-    ''' </summary>
     Public cDistribution As Control = New Control
 
-    ''' <summary>
-    ''' SortedList keeps its entries ordered by key. Add throws on a duplicate key or a Nothing key;
-    ''' assigning through the indexer replaces an existing entry instead.
-    ''' </summary>
     Public Comments As SortedList = New SortedList
     Public ShowNote As Boolean = True
-    ''' <summary>
-    ''' The doubled quotes give literal quote marks, and the &amp; _ continuations join the three
-    ''' pieces into one string.
-    ''' </summary>
     Public Note1 As String = "The ""Show All Files"" checkbox, displays every file tested in this catagory. The files displayed in green are for " & _
                              "reference only. The files in other colors did not pass rules currently installed for FileChecker. You should review " & _
                              "the status of each file, particularly those in red, and determine if action is required."
 
-    ''' <summary>
-    ''' WithEvents lets Handles clauses bind to these fields. Assigning a new instance to a field
-    ''' moves its handlers to that instance.
-    ''' </summary>
     Friend WithEvents TabPageDirectoryStructure As System.Windows.Forms.TabPage
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents TreeViewFolderTemplate As System.Windows.Forms.TreeView
@@ -99,8 +80,6 @@ Partial Public Class frmMain
     Friend WithEvents ListViewDuplicateFileData As System.Windows.Forms.ListView
 
     Public Sub New()
-        ' MyBase.New must come first. The field initializers above run right after it, so
-        ' InitializeComponent sees them already set.
         MyBase.New()
 
         'This call is required by the Windows Form Designer.
@@ -111,16 +90,11 @@ Partial Public Class frmMain
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Disposing is True only for an explicit Dispose call. From the finalizer, other managed
-        ' objects may already be gone, so they are left alone.
         If disposing Then
-            ' The components container may be Nothing, so it is checked before use.
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
         End If
-        ' The base call comes last, so the form's own handle and child controls are released after
-        ' the container.
         MyBase.Dispose(disposing)
     End Sub 'Dispose
 
