@@ -918,8 +918,8 @@ Module modDrawingFiles
         Dim ln As Integer = 0
         Dim pos As Integer = 0
         Dim ep As Integer = 0
-        Dim ds, mds As String
-        Dim a As String
+        Dim ds, runBy As String
+        Dim modifiedDate As String
         Dim FirstError As Boolean = True
 
         InputString = ""
@@ -934,8 +934,8 @@ Module modDrawingFiles
             fmain.ListViewQCReport.Items.Clear()
 
             ds = ""
-            mds = ""
-            a = ""
+            runBy = ""
+            modifiedDate = ""
             Dim rr As Boolean = False ' date was found
             ' The body runs at least once. An empty file yields one Nothing line, which
             ' matches no label.
@@ -956,7 +956,7 @@ Module modDrawingFiles
                 ix = InStr(InputString, REPORT_RUN_BY, CompareMethod.Text)
                 If ix > 0 Then
                     pos = ix + REPORT_RUN_BY.Length
-                    mds = Mid(InputString, pos + 1)
+                    runBy = Mid(InputString, pos + 1)
                     GoTo finished
                 End If
 
@@ -1009,7 +1009,7 @@ Module modDrawingFiles
                 ix = InStr(InputString, MODIFIED_DATE, CompareMethod.Text)
                 If ix > 0 Then
                     pos = ix + MODIFIED_DATE.Length
-                    a = Mid(InputString, pos + 1)
+                    modifiedDate = Mid(InputString, pos + 1)
                     ' Only the modified-date line closes a record. A report without it adds no
                     ' rows.
                     rr = True
@@ -1023,15 +1023,15 @@ finished:
                 If rr Then
                     Try
                         rr = False
-                        Dim louter As String = ""
+                        Dim remarks As String = ""
                         ' BEGIN QC INFO
 
                         rd.ReportDate = DateTime.Parse(ds)
-                        rd.ModifiedDate = DateTime.Parse(a) ' make available 
+                        rd.ModifiedDate = DateTime.Parse(modifiedDate) ' make available 
 
                         Dim fi As FileInfo = New FileInfo(rd.FileName)
                         Dim FileTitle As String = Path.GetFileNameWithoutExtension(fi.Name).ToLower
-                        Dim DReletivePath As String = MakeRelative(fi.DirectoryName, SubstitutePath(fi.DirectoryName).ToLower)
+                        Dim DRelativePath As String = MakeRelative(fi.DirectoryName, SubstitutePath(fi.DirectoryName).ToLower)
                         lvi = fmain.ListViewQCReport.Items.Add(FileTitle)
                         Try
                             lvi.SubItems.Add(Mid(fi.Extension, 2).ToLower)  ' list extension after title
@@ -1046,13 +1046,13 @@ finished:
                             ' A path starting with "." is relative to ProjectPath. Example:
                             ' ".\roads" gives ProjectPath & "\roads\name.ext". Anything else
                             ' is tried as an absolute folder.
-                            If Mid(DReletivePath, 1, 1) = "." Then
-                                If Not New FileInfo(ProjectPath & Mid(DReletivePath, 2) & "\" & lvi.Text & "." & lvi.SubItems(1).Text).Exists Then
+                            If Mid(DRelativePath, 1, 1) = "." Then
+                                If Not New FileInfo(ProjectPath & Mid(DRelativePath, 2) & "\" & lvi.Text & "." & lvi.SubItems(1).Text).Exists Then
                                     GoTo BadPath ' file not found as report says
                                 End If
                                 lvi.ForeColor = Color.Green ' file found as report says
                             Else
-                                If New FileInfo(DReletivePath & "\" & lvi.Text & "." & lvi.SubItems(1).Text).Exists Then
+                                If New FileInfo(DRelativePath & "\" & lvi.Text & "." & lvi.SubItems(1).Text).Exists Then
                                     lvi.ForeColor = Color.Green
                                 End If
                             End If
@@ -1063,13 +1063,13 @@ BadPath:
                             ' A file not found leaves the item's default colour, so anything
                             ' not Green here ends up Red with "Not found on disk".
                             If Not lvi.ForeColor.Equals(Color.Green) Then
-                                louter &= "Not found on disk; "
+                                remarks &= "Not found on disk; "
                                 lvi.ForeColor = Color.Red
                             End If
                         End Try
 
                         ' just show the directory relative part of the QC file
-                        lvi.SubItems.Add(DReletivePath)    ' if green- same as source file; else check for this file
+                        lvi.SubItems.Add(DRelativePath)    ' if green- same as source file; else check for this file
 
 
                         ' with file data documented, look for discipline records from which to match for critical status, etc.
@@ -1085,7 +1085,7 @@ BadPath:
                             cd.isCritical = False
                             cd.Description = ""
                             cd.Found = False
-                            louter &= "QC data not found for discipline\file; "
+                            remarks &= "QC data not found for discipline\file; "
                         Else
                             cd.Found = True
                         End If
@@ -1100,7 +1100,7 @@ BadPath:
                         ' check for manually entered compliance threshold
                         If cd.CompThresholdMet(rd.Compliance) Then
                             lvi.ForeColor = Color.Red
-                            louter &= "File Compliance percent < " & cd.CompThreshold & "%; " ' docs exceptions and non-compliance
+                            remarks &= "File Compliance percent < " & cd.CompThreshold & "%; " ' docs exceptions and non-compliance
                         End If
 
                         lvi.SubItems.Add(rd.Compliance)
@@ -1110,25 +1110,25 @@ BadPath:
                         lvi.SubItems.Add(rd.Rule)
 
                         ' prune off last ";"
-                        If Trim(louter) <> "" Then
+                        If Trim(remarks) <> "" Then
                             ' Drops the final "; " and adds a period. Example: "Not found on
                             ' disk; " becomes "Not found on disk.".
-                            louter = Mid(louter, 1, Len(louter) - 2) & "."
+                            remarks = Mid(remarks, 1, Len(remarks) - 2) & "."
                         Else
-                            louter = "OK"
+                            remarks = "OK"
                         End If
                         'add on the non-compliant bits and pieces
 
-                        lvi.SubItems.Add(louter)
+                        lvi.SubItems.Add(remarks)
                         ' Key shape matches the critical-file key in LoadDrawingFiles:
                         ' relative folder, "\", file name, in lowercase.
-                        FileRoot = (DReletivePath & "\" & fi.Name).ToLower
+                        FileRoot = (DRelativePath & "\" & fi.Name).ToLower
                         ' SortedList.Add throws on a duplicate key, so the first record for a
                         ' path wins.
                         If Not slQCRCritical.Contains(FileRoot) Then
                             ' The value is the remark followed by Color.ToString, e.g.
                             ' "OKColor [Green]". LoadDrawingFiles cuts it at "Color [".
-                            slQCRCritical.Add(FileRoot, louter & lvi.ForeColor.ToString)
+                            slQCRCritical.Add(FileRoot, remarks & lvi.ForeColor.ToString)
                         End If
                     Catch ex As Exception
                         Dim cm As String = "FileChecker failed to correctly process this QC file: " & vbLf & vbLf & fname & vbLf & vbLf & "System error message: " & ex.Message & vbLf & vbLf & "This file may have a QC data format FileChecker does not know.  If you believe this file is correct, please report to BRIRINIX." & vbLf & vbLf & "Note: You will see this error each time FileChecker accesses this file.  This will only affect processing for this file." & vbLf & vbLf & "The following record, starting at line no. " & (ln - 1).ToString & " may have caused the problem: " & vbLf & vbLf & Chr(34) & InputString & Chr(34)
