@@ -186,7 +186,7 @@ Partial Public Class frmMain
         Dim cd As DictionaryEntry
         With ComboBoxTypeFilter
             .Items.Clear()
-            .Items.Add("[All Types]")
+            .Items.Add(ALL_TYPES)
             .Items.Add("*.dgn,*.shg,*.plg")
             .Items.Add("*.dgn,*.shg,*.plg,*.ps")
             .Items.Add("*.doc,*.txt,*.rtf")
@@ -216,25 +216,25 @@ Partial Public Class frmMain
                 ' its normalisation.
                 Select Case cControl.Name
                     Case "TextBoxNameFilter"
-                        cControl.Text = "[All Names]"
+                        cControl.Text = ALL_NAMES
                     Case "ComboBoxTypeFilter"
-                        cControl.Text = "[All Types]"
+                        cControl.Text = ALL_TYPES
                     Case "TextBoxSearchText"
-                        cControl.Text = "[Ignore Text]"
+                        cControl.Text = IGNORE_TEXT
                 End Select
             Else
                 Select Case cControl.Name
                     Case "TextBoxNameFilter"
                         If InStr(TextBoxNameFilter.Text, "all names", CompareMethod.Text) <> 0 Then
-                            TextBoxNameFilter.Text = "[All Names]"
+                            TextBoxNameFilter.Text = ALL_NAMES
                         End If
                     Case "ComboBoxTypeFilter"
                         If InStr(ComboBoxTypeFilter.Text, "all types", CompareMethod.Text) <> 0 Then
-                            ComboBoxTypeFilter.Text = "[All Types]"
+                            ComboBoxTypeFilter.Text = ALL_TYPES
                         End If
                     Case "TextBoxSearchText"
                         If InStr(TextBoxSearchText.Text, "ignore text", CompareMethod.Text) <> 0 Then
-                            TextBoxSearchText.Text = "[Ignore Text]"
+                            TextBoxSearchText.Text = IGNORE_TEXT
                         End If
                 End Select
             End If
@@ -341,10 +341,10 @@ Partial Public Class frmMain
     Friend Sub ResetFileSearch()
         With Me
             .ListViewSearchResults.Items.Clear()
-            .TextBoxNameFilter.Text = "[All Names]"
-            .ComboBoxTypeFilter.Text = "[All Types]"
-            .TextBoxTypeFilter.Text = "[All Types]"
-            .TextBoxSearchText.Text = "[Ignore Text]"
+            .TextBoxNameFilter.Text = ALL_NAMES
+            .ComboBoxTypeFilter.Text = ALL_TYPES
+            .TextBoxTypeFilter.Text = ALL_TYPES
+            .TextBoxSearchText.Text = IGNORE_TEXT
             .CheckBoxREName.Checked = False
             .CheckBoxREType.Checked = False
             .CheckBoxREText.Checked = False
@@ -393,11 +393,11 @@ Partial Public Class frmMain
             ' The regex type box and the type combo hold separate texts, so the "all types" check
             ' reads whichever one is in use.
             If CheckBoxREType.Checked Then
-                If TextBoxTypeFilter.Text = "[All Types]" Then SearchingForAllFileTypes = True
+                If TextBoxTypeFilter.Text = ALL_TYPES Then SearchingForAllFileTypes = True
             Else
-                If ComboBoxTypeFilter.Text = "[All Types]" Then SearchingForAllFileTypes = True
+                If ComboBoxTypeFilter.Text = ALL_TYPES Then SearchingForAllFileTypes = True
             End If
-            If TextBoxSearchText.Text <> "[Ignore Text]" And SearchingForAllFileTypes Then
+            If TextBoxSearchText.Text <> IGNORE_TEXT And SearchingForAllFileTypes Then
                 Dim BadIdea As String = "You may wish to limit your search to text document types only." & vbLf & _
                     "Searching through all file types for text, is time consuming and can" & vbLf & _
                     "generate unpredictable results." & vbLf & vbLf & _
@@ -471,7 +471,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub TextBoxSearchText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles TextBoxSearchText.TextChanged
-        If TextBoxSearchText.Text <> "[Ignore Text]" Then
+        If TextBoxSearchText.Text <> IGNORE_TEXT Then
             CheckBoxAllowMultipleRecords.Enabled = True
             CheckBoxCaseSensitive.Enabled = True
         Else

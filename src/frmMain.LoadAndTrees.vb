@@ -213,7 +213,7 @@ Partial Public Class frmMain
         Dim pNode As TreeNode
         Dim objStd As StandardFolder
         'Insert root node
-        RootNode = TreeViewFolderTemplate.Nodes.Add("root")
+        RootNode = TreeViewFolderTemplate.Nodes.Add(_ROOT_)
         pNode = RootNode
         ' Each entry with Level above zero becomes a child of the node added just before it,
         ' whatever its level; only Level 0 entries go back under root. The order of

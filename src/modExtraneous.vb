@@ -67,7 +67,7 @@ Module modExtraneous
         For Each tn In fmain.TreeViewFolderTemplate.Nodes(0).Nodes
             ' Exit Function returns False here, so a stop never flags a folder as extraneous.
             If StopProcessing Then Exit Function
-            If xFolder = MakeRelative(tn.FullPath, "root") Then Return False
+            If xFolder = MakeRelative(tn.FullPath, _ROOT_) Then Return False
             ' RecurseControl returns False on a match at any depth of this template branch.
             If Not RecurseControl(tn, FullPath) Then Return False
         Next
@@ -112,7 +112,7 @@ Module modExtraneous
         Dim tn As TreeNode
         If StopProcessing Then Exit Function
         For Each tn In tNode.Nodes
-            If xFolder = MakeRelative(tn.FullPath, "root") Then Return False
+            If xFolder = MakeRelative(tn.FullPath, _ROOT_) Then Return False
             If Not RecurseControl(tn, FullPath) Then Return False
         Next
         Return True

@@ -27,7 +27,7 @@ Module modFileSearch
                 End If
                 ''prepare the search objet
                 ''name filter
-                If .TextBoxNameFilter.Text.Trim = "[All Names]" Then
+                If .TextBoxNameFilter.Text.Trim = ALL_NAMES Then
                     ' The placeholder text means no name filter.
                     NewSearch.NameFilter = ""
                 Else
@@ -39,13 +39,13 @@ Module modFileSearch
                     ' In regular expression mode the type comes from the text box, not the combo,
                     ' and TypeFilter is left unset.
                     NewSearch.TypeFilterRegExp = .TextBoxTypeFilter.Text
-                ElseIf .ComboBoxTypeFilter.Text.Trim = "[All Types]" Then
+                ElseIf .ComboBoxTypeFilter.Text.Trim = ALL_TYPES Then
                     NewSearch.TypeFilter = ""
                 Else
                     NewSearch.TypeFilter = .ComboBoxTypeFilter.Text
                 End If
                 ''text filter
-                If .TextBoxSearchText.Text.Trim = "[Ignore Text]" Then
+                If .TextBoxSearchText.Text.Trim = IGNORE_TEXT Then
                     NewSearch.TextFilter = ""
                 Else
                     NewSearch.TextFilter = .TextBoxSearchText.Text

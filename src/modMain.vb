@@ -32,7 +32,7 @@ Module modMain
     ''constant for sha values
     Friend Const SHA_NOT_COMPUTED = "SHA-1 not computed"
     ''' <summary>
-    ''' These texts must match the literals compared in FileSearch exactly.
+    ''' The search boxes' placeholder texts: a box that shows one sets no filter.
     ''' </summary>
     Friend Const ALL_NAMES = "[All Names]"
     Friend Const ALL_TYPES = "[All Types]"
